@@ -24,10 +24,9 @@ Public Class frmImprimir
                             Select Case RespEstado
                                 Case "OK"
                                     Try
-                                        ' Val gives 0 for empty or non-numeric text without
-                                        ' throwing, so 0 copies are printed but the server message
-                                        ' is still shown.
-                                        PageCount = Val(ConfigGetAtributo("copias"))
+                                        ' CInt throws on empty or non-numeric text, so one copy is
+                                        ' printed.
+                                        PageCount = CInt(ConfigGetAtributo("copias"))
                                     Catch
                                         PageCount = 1
                                     End Try
