@@ -17,7 +17,14 @@ Public Module mdlConfiguracion
     End Function
 
     Public Function ConfigGetAtributo(ByVal nombre As String) As String
-        Return If(XElement.Load(FicheroConfiguracion()).Attribute(nombre)?.Value, "")
+        Return Atributo(XElement.Load(FicheroConfiguracion()), nombre)
+    End Function
+
+    ''' <summary>
+    ''' An attribute's value, "" where it is not set.
+    ''' </summary>
+    Friend Function Atributo(ByVal elemento As XElement, ByVal nombre As String) As String
+        Return If(elemento.Attribute(nombre)?.Value, "")
     End Function
 
     Public WriteOnly Property ConfigSetAtributo(ByVal nombre As String) As String

@@ -52,10 +52,6 @@ Public Module mdlServidor
         Return True
     End Function
 
-    Private Function Atributo(ByVal elemento As XElement, ByVal nombre As String) As String
-        Return If(elemento.Attribute(nombre)?.Value, "")
-    End Function
-
     Private Function Paginas(ByVal documento As String) As IEnumerable(Of XElement)
         Return mRespuesta.Elements("documento").First(Function(d) Atributo(d, "nombre") = documento).Elements("pagina")
     End Function

@@ -91,7 +91,7 @@ Public Class Pruebas
         Dim mPeticiones As New List(Of String)
         ConfigSetAtributo("servidor") = Servir(Function(u)
                                                    mPeticiones.Add(u.PathAndQuery)
-                                                   Return Text.Encoding.UTF8.GetBytes("<respuesta estado='OK'><documento nombre='a.txt'><pagina numero='2'>Página " & u.Query.Substring(u.Query.Length - 1) & "</pagina></documento></respuesta>")
+                                                   Return Text.Encoding.UTF8.GetBytes("<respuesta estado='OK'><documento nombre='a.txt'><pagina numero='2'>Página 2</pagina></documento></respuesta>")
                                                End Function)
         ConfigSetAtributo("cliente") = "C 1"
         ConfigSetAtributo("telefono") = "600"
