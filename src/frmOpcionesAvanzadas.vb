@@ -21,8 +21,9 @@ Public Class frmOpcionesAvanzadas
         lista.Items.Clear()
         lista.Items.AddRange(elementos.ToArray())
         lista.SelectedIndex = 0
+        Dim mGuardado As String = ConfigGetAtributo(atributo)
         For Each mElemento In lista.Items
-            If mElemento.ToString() = ConfigGetAtributo(atributo) Then lista.SelectedItem = mElemento
+            If mElemento.ToString() = mGuardado Then lista.SelectedItem = mElemento
         Next
     End Sub
 

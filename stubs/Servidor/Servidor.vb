@@ -40,13 +40,14 @@ Module Servidor
                 End If
             Case "imprimir"
                 Dim mFichero As String = Path.Combine(mDocumentos.FullName, q("listado"))
+                Dim mPaginas As String() = If(File.Exists(mFichero), Paginas(mFichero), {})
                 Dim mPagina As Integer
-                If Not File.Exists(mFichero) OrElse Not Integer.TryParse(q("pag"), mPagina) OrElse mPagina < 1 OrElse mPagina > Paginas(mFichero).Length Then
+                If Not Integer.TryParse(q("pag"), mPagina) OrElse mPagina < 1 OrElse mPagina > mPaginas.Length Then
                     mRespuesta = Respuesta("ERROR", "No existe la página " & q("pag") & " de " & q("listado") & ".")
                 Else
                     mRespuesta = Respuesta("OK", "Impresa la página " & mPagina & " de " & q("listado") & ".")
                     mRespuesta.Add(New XElement("documento", New XAttribute("nombre", q("listado")),
-                        New XElement("pagina", New XAttribute("numero", mPagina), Paginas(mFichero)(mPagina - 1))))
+                        New XElement("pagina", New XAttribute("numero", mPagina), mPaginas(mPagina - 1))))
                 End If
             Case "infoactu"
                 Dim mInstalada As New Version(q("ver"))
