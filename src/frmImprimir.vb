@@ -60,7 +60,7 @@ Public Class frmImprimir
     Private Function ObtenerPaginasUltimoListado() As Dictionary(Of String, List(Of String))
         If (ConfigGetAtributo("cliente") = "") Or (ConfigGetAtributo("telefono") = "") Or (ConfigGetAtributo("servidor") = "") Then
             frmOpcionesAvanzadas.ShowDialog()
-            Debugger.Break()
+            If Debugger.IsAttached Then Debugger.Break()
         End If
         Dim mResponse As String
         mResponse = RequestServer("listarultimo", "")
