@@ -5,10 +5,10 @@ Public Class frmImprimir
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim PageCount = 0
+        Dim CopyCount = 0
         Dim iCopy = 0
         Dim mMensajeServidor As String
-        Dim mPages As New Dictionary(Of String, List(Of String))
+        Dim mPages As Dictionary(Of String, List(Of String))
         Dim mContenidoPag As String
         mPages = ObtenerPaginasUltimoListado()
         Dim mListadoPaginas As KeyValuePair(Of String, List(Of String))
@@ -26,13 +26,13 @@ Public Class frmImprimir
                                     Try
                                         ' CInt throws on empty or non-numeric text, so one copy is
                                         ' printed.
-                                        PageCount = CInt(ConfigGetAtributo("copias"))
+                                        CopyCount = CInt(ConfigGetAtributo("copias"))
                                     Catch
-                                        PageCount = 1
+                                        CopyCount = 1
                                     End Try
                                     mMensajeServidor = RespMensajeInfo
                                     mContenidoPag = RespContenidoPagina(mListadoPaginas.Key, mPagina)
-                                    For iCopy = 1 To PageCount
+                                    For iCopy = 1 To CopyCount
                                         IniciarVista(mContenidoPag, mListadoPaginas.Key)
                                         ' A cancel leaves the whole handler, so the remaining
                                         ' copies, the remaining pages and this page's server
