@@ -38,15 +38,15 @@ Public Class frmAcercaDe
 
                         'descargar el fichero y ejecutarlo
                         Try
-                            Dim ficontim As String = GetCurrentDirectory() & RespFicheroActualizacion
+                            Dim ficheroActualizacion As String = GetCurrentDirectory() & RespFicheroActualizacion
 
-                            DownloadFileBinary(ficontim, ConfigGetAtributo("servidor") + RespFicheroActualizacion)
+                            DownloadFileBinary(ficheroActualizacion, ConfigGetAtributo("servidor") + RespFicheroActualizacion)
 
-                            If File.Exists(ficontim) Then
-                                shell_execute(ficontim)
+                            If File.Exists(ficheroActualizacion) Then
+                                shell_execute(ficheroActualizacion)
                             End If
                         Catch ex As Exception
-                            MsgBox(ex.Message.ToString)
+                            MsgBox(ex.Message)
                         End Try
                         Cursor.Current = oldCursor
                     End If
